@@ -141,3 +141,19 @@ Namespace My
         End Property
     End Class
 End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.CerebralPowerTraining___簡単な計算.My.MySettings
+            Get
+                Return Global.CerebralPowerTraining___簡単な計算.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
