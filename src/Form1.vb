@@ -483,9 +483,7 @@ Public Class Form1
                         Me.TextBox1.Text = ""
                         Me.TextBox1.Focus()
                     End If
-                End If
-
-                If Me.Label2.Text = "－" Then
+                ElseIf Me.Label2.Text = "－" Then
                     e.Handled = True
                     Dim numbers1 As Integer = Me.Label5.Text
                     Dim numbers2 As Integer = Me.Label3.Text
@@ -570,9 +568,7 @@ Public Class Form1
                         Me.TextBox1.Text = ""
                         Me.TextBox1.Focus()
                     End If
-                End If
-
-                If Me.Label2.Text = "×" Then
+                ElseIf Me.Label2.Text = "×" Then
                     e.Handled = True
                     Dim numbers1 As Integer = Me.Label5.Text
                     Dim numbers2 As Integer = Me.Label3.Text
