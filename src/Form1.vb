@@ -218,7 +218,7 @@ Public Class Form1
                             ' When all three operations are enabled: 0 means addition, 1 means
                             ' multiplication, 2 means subtraction, each with a one-in-three
                             ' chance. In the two-operation branches, 0 means the first operation
-                            ' listed and anything else means multiplication.
+                            ' listed and anything else means the second.
                             kekka = suz.Next(0, 3)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
@@ -235,6 +235,17 @@ Public Class Form1
                                 Me.Label3.Text = suzi.Next(1, My.Settings.MultiplicationSetting)
                             End If
                             If kekka = 2 Then
+                                Me.Label2.Text = "－"
+                                Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                            End If
+                        Else
+                            kekka = suz.Next(0, 2)
+                            If kekka = 0 Then
+                                Me.Label2.Text = "＋"
+                                Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                Me.Label3.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                            Else
                                 Me.Label2.Text = "－"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                 Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -422,6 +433,17 @@ Public Class Form1
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                     End If
+                                Else
+                                    kekka = suz.Next(0, 2)
+                                    If kekka = 0 Then
+                                        Me.Label2.Text = "＋"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                    Else
+                                        Me.Label2.Text = "－"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                    End If
                                 End If
                             Else
                                 If My.Settings.Multiplication = True Then
@@ -513,6 +535,17 @@ Public Class Form1
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                     End If
+                                Else
+                                    kekka = suz.Next(0, 2)
+                                    If kekka = 0 Then
+                                        Me.Label2.Text = "＋"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                    Else
+                                        Me.Label2.Text = "－"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                    End If
                                 End If
                             Else
                                 If My.Settings.Multiplication = True Then
@@ -595,6 +628,17 @@ Public Class Form1
                                         Me.Label3.Text = suzi.Next(1, My.Settings.MultiplicationSetting)
                                     End If
                                     If kekka = 2 Then
+                                        Me.Label2.Text = "－"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                    End If
+                                Else
+                                    kekka = suz.Next(0, 2)
+                                    If kekka = 0 Then
+                                        Me.Label2.Text = "＋"
+                                        Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                        Me.Label3.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                    Else
                                         Me.Label2.Text = "－"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -778,6 +822,17 @@ Public Class Form1
                                 Me.Label3.Text = suzi.Next(1, My.Settings.MultiplicationSetting)
                             End If
                             If kekka = 2 Then
+                                Me.Label2.Text = "－"
+                                Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                                Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
+                            End If
+                        Else
+                            kekka = suz.Next(0, 2)
+                            If kekka = 0 Then
+                                Me.Label2.Text = "＋"
+                                Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                                Me.Label3.Text = suzi.Next(1, My.Settings.AdditionSetting)
+                            Else
                                 Me.Label2.Text = "－"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                 Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
