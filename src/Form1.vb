@@ -893,4 +893,9 @@ Public Class Form1
         End Try
     End Sub
 
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'Monoのテキストボックスが持つ既定のメニューを外し、ContextMenuStrip1（クリア）を出す。
+        Me.TextBox1.ContextMenu = Nothing
+    End Sub
+
 End Class
