@@ -87,11 +87,10 @@ Public Class DialogTests
 
     <Fact>
     Public Sub HoveringShowsAHintAndLeavingClearsIt()
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         For Each item As Object In {Form.Button2, Form.バージョン情報AToolStripMenuItem}
-            item.GetType().GetMethod("OnMouseEnter", flags).Invoke(item, New Object() {EventArgs.Empty})
+            item.GetType().GetMethod("OnMouseEnter", NonPublicInstance).Invoke(item, New Object() {EventArgs.Empty})
             Assert.NotEqual("", Form.ToolStripStatusLabel1.Text)
-            item.GetType().GetMethod("OnMouseLeave", flags).Invoke(item, New Object() {EventArgs.Empty})
+            item.GetType().GetMethod("OnMouseLeave", NonPublicInstance).Invoke(item, New Object() {EventArgs.Empty})
             Assert.Equal("", Form.ToolStripStatusLabel1.Text)
         Next
     End Sub

@@ -5,10 +5,15 @@
 Friend Module Drive
 
     ''' <summary>
+    ''' The flags that find a private instance member by its name.
+    ''' </summary>
+    Friend Const NonPublicInstance As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+
+    ''' <summary>
     ''' Calls a private event handler of a form, with the form as the sender.
     ''' </summary>
     Sub Raise(ByVal target As Form, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
+        target.GetType().GetMethod(handler, NonPublicInstance).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
@@ -25,7 +30,7 @@ Friend Module Drive
     Function NewFolder(ByVal form As Form1) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
-        GetType(Form1).GetField("Formdat", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(form, folder)
+        GetType(Form1).GetField("Formdat", NonPublicInstance).SetValue(form, folder)
         Return folder
     End Function
 

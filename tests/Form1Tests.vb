@@ -27,9 +27,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub TheApplicationStartsWithForm1()
         Dim app As CerebralPowerTraining___簡単な計算.My.MyApplication = CerebralPowerTraining___簡単な計算.My.MyProject.Application
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
-        Dim main As Form = app.GetType().GetProperty("MainForm", flags).GetValue(app)
+        app.GetType().GetMethod("OnCreateMainForm", NonPublicInstance).Invoke(app, Nothing)
+        Dim main As Form = app.GetType().GetProperty("MainForm", NonPublicInstance).GetValue(app)
         Assert.IsType(Of Form1)(main)
         Assert.Equal("CerebralPowerTraining - 簡単な計算", main.Text)
     End Sub
