@@ -495,8 +495,10 @@ Public Class Form1
                     Else
 
                         ' Playing in the background returns at once, so input is not blocked. A
-                        ' new sound replaces one that is still playing.
-                        If My.Settings.Sound Then
+                        ' new sound replaces one that is still playing. A sound file that is not
+                        ' there is not played: Mono's player fails on its own thread, where no Catch
+                        ' here reaches it, and that ends the program.
+                        If My.Settings.Sound AndAlso My.Computer.FileSystem.FileExists(My.Settings.SoundFile) Then
                             My.Computer.Audio.Play(My.Settings.SoundFile, AudioPlayMode.Background)
                         End If
                         ' Score has no lower bound and can go below zero. The operator and
@@ -594,7 +596,7 @@ Public Class Form1
                         Me.TextBox1.Text = ""
                         Me.TextBox1.Focus()
                     Else
-                        If My.Settings.Sound Then
+                        If My.Settings.Sound AndAlso My.Computer.FileSystem.FileExists(My.Settings.SoundFile) Then
                             My.Computer.Audio.Play(My.Settings.SoundFile, AudioPlayMode.Background)
                         End If
                         Me.Label9.Text = Me.Label9.Text - 1
@@ -691,7 +693,7 @@ Public Class Form1
                         Me.TextBox1.Text = ""
                         Me.TextBox1.Focus()
                     Else
-                        If My.Settings.Sound Then
+                        If My.Settings.Sound AndAlso My.Computer.FileSystem.FileExists(My.Settings.SoundFile) Then
                             My.Computer.Audio.Play(My.Settings.SoundFile, AudioPlayMode.Background)
                         End If
                         Me.Label9.Text = Me.Label9.Text - 1
@@ -701,10 +703,15 @@ Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            ' Reached for any exception in the Try, including unparsable input. It applies the
-            ' same penalty as a wrong answer: sound, score minus 1, cleared box.
-            If My.Settings.Sound Then
-                My.Computer.Audio.Play(My.Settings.SoundFile, AudioPlayMode.Background)
+            ' Reached for any exception in the Try, including unparsable input and a sound file
+            ' that cannot be played. It applies the same penalty as a wrong answer: sound, score
+            ' minus 1, cleared box.
+            If My.Settings.Sound AndAlso My.Computer.FileSystem.FileExists(My.Settings.SoundFile) Then
+                Try
+                    My.Computer.Audio.Play(My.Settings.SoundFile, AudioPlayMode.Background)
+                Catch
+                    ' A file that is there but cannot be played throws here too; only the sound is lost.
+                End Try
             End If
             Me.Label9.Text = Me.Label9.Text - 1
             Me.TextBox1.Text = ""

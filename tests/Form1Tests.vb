@@ -77,6 +77,9 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub AWrongOrUnreadableAnswerCostsAPointAndKeepsTheProblem()
+        ' With the sound on and its file not there, the answer costs the point and the program goes on.
+        Settings.Sound = True
+        Settings.SoundFile = Path.Combine(NewFolder(Form), "wav001.wav")
         SetProblem("6", "×", "7")
         Answer(Form, "41")
         Assert.Equal("-1", Form.Label9.Text)
@@ -84,6 +87,8 @@ Public Class Form1Tests
         Assert.Equal("-2", Form.Label9.Text)
         Assert.Equal("6 × 7", Problem())
         Assert.Equal("", Form.TextBox1.Text)
+        ' The sound is played in the background: give it the time to fail.
+        Threading.Thread.Sleep(1000)
     End Sub
 
     <Fact>
