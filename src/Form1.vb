@@ -14,7 +14,7 @@ Public Class Form1
     ''' <summary>
     ''' Draws only the choice of operation, apart from the operands.
     ''' </summary>
-    Private suz As New Random()
+    Private operationRandom As New Random()
     ''' <summary>
     ''' Folder of the running executable. Readme.txt and the score log DATE001.txt are both resolved
     ''' from it.
@@ -219,7 +219,7 @@ Public Class Form1
                             ' multiplication, 2 means subtraction, each with a one-in-three
                             ' chance. In the two-operation branches, 0 means the first operation
                             ' listed and anything else means the second.
-                            kekka = suz.Next(0, 3)
+                            kekka = operationRandom.Next(0, 3)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 ' Random.Next excludes its upper bound. An AdditionSetting of 10
@@ -240,7 +240,7 @@ Public Class Form1
                                 Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                             End If
                         Else
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -253,7 +253,7 @@ Public Class Form1
                         End If
                     Else
                         If My.Settings.Multiplication = True Then
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -272,7 +272,7 @@ Public Class Form1
                 Else
                     If My.Settings.Subtraction = True Then
                         If My.Settings.Multiplication = True Then
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "－"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -417,7 +417,7 @@ Public Class Form1
                         If My.Settings.Addition = True Then
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 3)
+                                    kekka = operationRandom.Next(0, 3)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -434,7 +434,7 @@ Public Class Form1
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                     End If
                                 Else
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -447,7 +447,7 @@ Public Class Form1
                                 End If
                             Else
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -466,7 +466,7 @@ Public Class Form1
                         Else
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "－"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -521,7 +521,7 @@ Public Class Form1
                         If My.Settings.Addition = True Then
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 3)
+                                    kekka = operationRandom.Next(0, 3)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -538,7 +538,7 @@ Public Class Form1
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                     End If
                                 Else
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -551,7 +551,7 @@ Public Class Form1
                                 End If
                             Else
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -570,7 +570,7 @@ Public Class Form1
                         Else
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "－"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -618,7 +618,7 @@ Public Class Form1
                         If My.Settings.Addition = True Then
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 3)
+                                    kekka = operationRandom.Next(0, 3)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -635,7 +635,7 @@ Public Class Form1
                                         Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                                     End If
                                 Else
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -648,7 +648,7 @@ Public Class Form1
                                 End If
                             Else
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "＋"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -667,7 +667,7 @@ Public Class Form1
                         Else
                             If My.Settings.Subtraction = True Then
                                 If My.Settings.Multiplication = True Then
-                                    kekka = suz.Next(0, 2)
+                                    kekka = operationRandom.Next(0, 2)
                                     If kekka = 0 Then
                                         Me.Label2.Text = "－"
                                         Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
@@ -817,7 +817,7 @@ Public Class Form1
                 If My.Settings.Addition = True Then
                     If My.Settings.Subtraction = True Then
                         If My.Settings.Multiplication = True Then
-                            kekka = suz.Next(0, 3)
+                            kekka = operationRandom.Next(0, 3)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -834,7 +834,7 @@ Public Class Form1
                                 Me.Label3.Text = suzi.Next(1, My.Settings.SubtractionSetting)
                             End If
                         Else
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -847,7 +847,7 @@ Public Class Form1
                         End If
                     Else
                         If My.Settings.Multiplication = True Then
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "＋"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.AdditionSetting)
@@ -866,7 +866,7 @@ Public Class Form1
                 Else
                     If My.Settings.Subtraction = True Then
                         If My.Settings.Multiplication = True Then
-                            kekka = suz.Next(0, 2)
+                            kekka = operationRandom.Next(0, 2)
                             If kekka = 0 Then
                                 Me.Label2.Text = "－"
                                 Me.Label5.Text = suzi.Next(1, My.Settings.SubtractionSetting)
