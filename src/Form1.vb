@@ -19,7 +19,7 @@ Public Class Form1
     ''' Folder of the running executable. Readme.txt and the score log DATE001.txt are both resolved
     ''' from it.
     ''' </summary>
-    Private Formdat As String = Path.GetDirectoryName(Application.ExecutablePath)
+    Private executableFolder As String = Path.GetDirectoryName(Application.ExecutablePath)
 
 
     Private Sub 作者にメールEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 作者にメールEToolStripMenuItem.Click
@@ -52,8 +52,8 @@ Public Class Form1
     ''' </summary>
     Private Sub Readmetxtを開くRToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Readmetxtを開くRToolStripMenuItem.Click
         Try
-            If IO.File.Exists(Formdat & "\Readme.txt") Then
-                Process.Start(Formdat & "\Readme.txt")
+            If IO.File.Exists(executableFolder & "\Readme.txt") Then
+                Process.Start(executableFolder & "\Readme.txt")
             Else
                 MsgBox("Readme.txtが見つかりません。")
             End If
@@ -368,16 +368,16 @@ Public Class Form1
                 ' DATE001.txt must already exist beside the executable. If it does not,
                 ' ReadAllText throws, the Catch below shows the error, and this round's score is
                 ' not logged.
-                Dim str As String = My.Computer.FileSystem.ReadAllText(Formdat & "\DATE001.txt")
+                Dim str As String = My.Computer.FileSystem.ReadAllText(executableFolder & "\DATE001.txt")
                 ' An empty log gets the first entry with no leading line break and replaces the
                 ' file. Each entry is the current date and time in the current culture's format, a
                 ' space, the score and 点.
                 If str = "" Then
-                    My.Computer.FileSystem.WriteAllText(Formdat & "\DATE001.txt", DateTime.Now.ToString & " " & tension & "点", False)
+                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", DateTime.Now.ToString & " " & tension & "点", False)
                 Else
                     ' Later entries are appended with the CRLF in front, so the file keeps one
                     ' entry per line and has no trailing line break.
-                    My.Computer.FileSystem.WriteAllText(Formdat & "\DATE001.txt", vbCrLf & DateTime.Now.ToString & " " & tension & "点", True)
+                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", vbCrLf & DateTime.Now.ToString & " " & tension & "点", True)
                 End If
 
             End If

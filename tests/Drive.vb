@@ -30,7 +30,7 @@ Friend Module Drive
     Function NewFolder(ByVal form As Form1) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
-        GetType(Form1).GetField("Formdat", NonPublicInstance).SetValue(form, folder)
+        GetType(Form1).GetField("executableFolder", NonPublicInstance).SetValue(form, folder)
         Return folder
     End Function
 
