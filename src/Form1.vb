@@ -333,7 +333,7 @@ Public Class Form1
 
                 ' The score is copied here because Label9 is reset to "0" further down, before the
                 ' message boxes and the log write use it. It may be negative, for example "-2".
-                Dim tension As String = Me.Label9.Text
+                Dim score As String = Me.Label9.Text
                 Me.Button1.Enabled = True
                 Me.Button2.Enabled = False
                 Me.オプションOToolStripMenuItem.Enabled = True
@@ -363,21 +363,21 @@ Public Class Form1
                 Me.Label9.Text = "0"
 
                 MessageBox.Show("終了", "CerebralPowerTraining", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                MessageBox.Show("あなたの点数は" & tension & "点です。", "CerebralPowerTraining", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("あなたの点数は" & score & "点です。", "CerebralPowerTraining", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 ' DATE001.txt must already exist beside the executable. If it does not,
                 ' ReadAllText throws, the Catch below shows the error, and this round's score is
                 ' not logged.
-                Dim str As String = My.Computer.FileSystem.ReadAllText(executableFolder & "\DATE001.txt")
+                Dim logText As String = My.Computer.FileSystem.ReadAllText(executableFolder & "\DATE001.txt")
                 ' An empty log gets the first entry with no leading line break and replaces the
                 ' file. Each entry is the current date and time in the current culture's format, a
                 ' space, the score and 点.
-                If str = "" Then
-                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", DateTime.Now.ToString & " " & tension & "点", False)
+                If logText = "" Then
+                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", DateTime.Now.ToString & " " & score & "点", False)
                 Else
                     ' Later entries are appended with the CRLF in front, so the file keeps one
                     ' entry per line and has no trailing line break.
-                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", vbCrLf & DateTime.Now.ToString & " " & tension & "点", True)
+                    My.Computer.FileSystem.WriteAllText(executableFolder & "\DATE001.txt", vbCrLf & DateTime.Now.ToString & " " & score & "点", True)
                 End If
 
             End If
