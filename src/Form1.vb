@@ -396,7 +396,7 @@ Public Class Form1
     ''' </summary>
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Try
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 ' TextBox1 is multiline, so an unhandled Enter would put a line break into the
                 ' answer text.
                 e.Handled = True
@@ -404,14 +404,13 @@ Public Class Form1
                     e.Handled = True
                     ' Operands are read back from the label text, so the label text is the only
                     ' record of the current problem.
-                    Dim numbers1 As Integer = Me.Label5.Text
-                    Dim numbers2 As Integer = Me.Label3.Text
-                    Dim number3 As Integer
-                    number3 = (numbers1 + numbers2)
+                    Dim operand1 As Integer = Me.Label5.Text
+                    Dim operand2 As Integer = Me.Label3.Text
+                    Dim answer As Integer = operand1 + operand2
                     ' The typed text is converted to a number to compare it with the result. Text
                     ' that is empty or not numeric throws InvalidCastException, and the Catch at
                     ' the end of this handler treats that as a wrong answer.
-                    If Me.TextBox1.Text = number3 Then
+                    If Me.TextBox1.Text = answer Then
                         Me.Label9.Text = Me.Label9.Text + 1
                         Dim kekka As Integer
                         If My.Settings.Addition = True Then
@@ -509,13 +508,12 @@ Public Class Form1
                     End If
                 ElseIf Me.Label2.Text = "－" Then
                     e.Handled = True
-                    Dim numbers1 As Integer = Me.Label5.Text
-                    Dim numbers2 As Integer = Me.Label3.Text
-                    Dim number3 As Integer
+                    Dim operand1 As Integer = Me.Label5.Text
+                    Dim operand2 As Integer = Me.Label3.Text
                     ' Both operands are drawn on their own, so the result can be zero or negative.
                     ' For example, 3 − 7 needs the answer -4.
-                    number3 = (numbers1 - numbers2)
-                    If Me.TextBox1.Text = number3 Then
+                    Dim answer As Integer = operand1 - operand2
+                    If Me.TextBox1.Text = answer Then
                         Me.Label9.Text = Me.Label9.Text + 1
                         Dim kekka As Integer
                         If My.Settings.Addition = True Then
@@ -605,14 +603,13 @@ Public Class Form1
                     End If
                 ElseIf Me.Label2.Text = "×" Then
                     e.Handled = True
-                    Dim numbers1 As Integer = Me.Label5.Text
-                    Dim numbers2 As Integer = Me.Label3.Text
-                    Dim number3 As Integer
+                    Dim operand1 As Integer = Me.Label5.Text
+                    Dim operand2 As Integer = Me.Label3.Text
                     ' Integer multiplication. The product throws OverflowException only when an
                     ' operand exceeds 46340, which a MultiplicationSetting of 46342 or more
                     ' allows. 46341 × 46341 = 2147488281, which is above Integer.MaxValue.
-                    number3 = (numbers1 * numbers2)
-                    If Me.TextBox1.Text = number3 Then
+                    Dim answer As Integer = operand1 * operand2
+                    If Me.TextBox1.Text = answer Then
                         Me.Label9.Text = Me.Label9.Text + 1
                         Dim kekka As Integer
                         If My.Settings.Addition = True Then
